@@ -1034,7 +1034,7 @@ ato:
                 rss.Close()
             End If
         Next
-        mydoc.SaveAs(Application.StartupPath & "\" & Year(Now) & "-" & Month(Now) & "-" & Day(Now) & ".doc")
+        mydoc.SaveAs(Application.StartupPath & "\" & Year(Now) & "-" & Month(Now) & "-" & DateAndTime.Day(Now) & ".doc")
         mydoc.Close()
         CType(appWord, Microsoft.Office.Interop.Word._Application).Quit()
         appWord = Nothing
@@ -1079,7 +1079,7 @@ ato:
                 rss.Close()
             End If
         Next
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & Year(Now) & "-" & Month(Now) & "-" & Day(Now) & ".csv", x, False)
+        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & Year(Now) & "-" & Month(Now) & "-" & DateAndTime.Day(Now) & ".csv", x, False)
         SqlConnection.Close()
         MsgBox("创建CSV完毕")
     End Sub
