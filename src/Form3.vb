@@ -89,7 +89,7 @@ ato:
                 product = Split(html, "{end}")
                 dbTrans = SqlConnection.BeginTransaction()
                 For i = 0 To UBound(product) - 1
-                    If product(i) <> "" Then
+                    If product(i) <> "" AndAlso checkqq(Split(product(i), "|")(0), domain) = False Then
                         p = Split(product(i), "==")
                         x = Split(p(0), "|")
                         If x(18) = x(26) Then
@@ -185,6 +185,10 @@ ato:
     ''' <remarks></remarks>
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dingwei = "1"
+        zencart = AddressOf SetListBox
+        zencart2 = AddressOf SetListBox2
+        jieshu = AddressOf jieshulebox
+        urlTaskMux = New Mutex()
         SetClassLong(Me.Handle, GCL_STYLE, GetClassLong(Me.Handle, GCL_STYLE) Or CS_DROPSHADOW)
         If Not File.Exists(Application.StartupPath & "\" & "task.db") Then '不存在则创建字库
             Dim newCon As SQLiteConnection
@@ -672,7 +676,40 @@ ato:
         End If
     End Sub
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        allurl = loadurls(CheckBox2.Checked, ComboBox2.Text)
+        xcnum = Math.Min(allurl.Count, 5)
+        Button5.Enabled = False
+        Dim i As Integer
+        For i = 1 To xcnum
+            Dim th As New Thread(AddressOf getcustomer)
+            th.Start()
+        Next
+        Timer1.Enabled = True
     End Sub
+    ''' <summary>
+    ''' 接口列表，每项为 类型|主域|接口路径|密码
+    ''' </summary>
+    Private Function loadurls(ByVal all As Boolean, ByVal domain As String) As Collection
+        Dim urls As New Collection
+        Dim SqlConnection As SQLiteConnection
+        Dim sqlCmd As SQLiteCommand
+        SqlConnection = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db")
+        SqlConnection.Open()
+        sqlCmd = New SQLiteCommand(SqlConnection)
+        sqlCmd.CommandText = "select * from jiekou"
+        If all = False Then
+            sqlCmd.CommandText = "select * from jiekou where domain=@domain"
+            sqlCmd.Parameters.AddWithValue("@domain", domain)
+        End If
+        Dim rs As SQLiteDataReader
+        rs = sqlCmd.ExecuteReader
+        Do While rs.Read
+            urls.Add(rs("ca") & "|" & rs("domain") & "|" & rs("jkurl") & "|" & rs("pswd"))
+        Loop
+        rs.Close()
+        SqlConnection.Close()
+        Return urls
+    End Function
     Public Sub getcustomer()
         On Error Resume Next
         Do While 1
@@ -729,6 +766,15 @@ ato:
         loadlist3("", "", "")
     End Sub
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        allurls = loadurls(CheckBox4.Checked, ComboBox3.Text)
+        xcnums = Math.Min(allurls.Count, 5)
+        Button9.Enabled = False
+        Dim i As Integer
+        For i = 1 To xcnums
+            Dim th As New Thread(AddressOf getorders)
+            th.Start()
+        Next
+        Timer2.Enabled = True
     End Sub
     Public Sub getorders()
         On Error Resume Next
