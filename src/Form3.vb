@@ -949,7 +949,7 @@ ato:
                 "while($prorows=mysql_fetch_array($rspro)){" & vbCrLf &
                 "$rsp=mysql_query(""select * from "".constant(""DB_PREFIX"").""products where products_id='"".$prorows[products_id].""'"");" & vbCrLf &
                 "$pro=mysql_fetch_array($rsp);" & vbCrLf &
-                "$rsg=mysql_query(""select * from "".constant(""DB_PREFIX"").""orders_products_attributes where orders_products_id='"".$prorows[products_id].""'"");" & vbCrLf &
+                "$rsg=mysql_query(""select * from "".constant(""DB_PREFIX"").""orders_products_attributes where orders_products_id='"".$prorows[orders_products_id].""'"");" & vbCrLf &
                 "$prog=mysql_fetch_array($rsg);" & vbCrLf &
                 "echo $prorows[orders_id].'|';" & vbCrLf &
                 "echo $prorows[products_model].'|';" & vbCrLf &

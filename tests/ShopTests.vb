@@ -62,7 +62,7 @@ Public Class ShopTests
                    UI.Main.CheckBox4.Checked = True
                    Assert.Equal("", Fetch(UI.Main.Button9, "Button9_Click"))
                    Assert.Equal({"2|不一致|Ann Wu", "1|一致|Tom Lee"}, UI.Rows(UI.Main.ListView3).Select(Function(r) String.Join("|", r.Split("|"c).Skip(3).Take(3))))
-                   Assert.Equal("1|Shirt|2|Size:L|shirt.jpg,1|Hat|1|:|hat.jpg,2|Shirt|1|Size:L|shirt.jpg",
+                   Assert.Equal("1|Shirt|2|Size:L|shirt.jpg,1|Hat|1|:|hat.jpg,2|Shirt|1|:|shirt.jpg",
                                 UI.Sql("select group_concat(orders_id||'|'||products_name||'|'||products_quantity||'|'||attributes||'|'||products_image) from order_pro where domain=@p0", Site))
                    Assert.Equal(Site & "/jk.php|secret|Pending", UI.Sql("select jkurl||'|'||pswd||'|'||orders_status_name from orders where orders_id='1'"))
                    Assert.Equal("", Fetch(UI.Main.Button9, "Button9_Click"))

@@ -10,7 +10,7 @@ INSERT INTO orders (orders_id, customers_name, customers_telephone, customers_em
   delivery_city, delivery_postcode, delivery_country, billing_name, billing_country, date_purchased, orders_status, currency, order_total) VALUES
   (1, 'Tom Lee', '555-0101', 'tom@shop.example', 'Tom Lee', '1 Main St', 'Springfield', '12345', 'United States', 'Tom Lee', 'United States', '2026-12-01 10:05:00', 1, 'USD', 25.00),
   (2, 'Ann Wu', '555-0102', 'ann@shop.example', 'Ann Wu', '2 High St', 'Leeds', 'LS1 1AA', 'United Kingdom', 'Ann Wu', 'France', '2026-12-02 11:00:00', 1, 'GBP', 10.00);
-INSERT INTO orders_products (orders_id, products_id, products_model, products_name, products_price, final_price, products_quantity) VALUES
-  (1, 10, 'SH-1', 'Shirt', 10, 10, 2), (1, 11, 'HT-1', 'Hat', 5, 5, 1), (2, 10, 'SH-1', 'Shirt', 10, 10, 1);
-INSERT INTO orders_products_attributes (orders_products_id, products_options, products_options_values) VALUES (10, 'Size', 'L');
+INSERT INTO orders_products (orders_products_id, orders_id, products_id, products_model, products_name, products_price, final_price, products_quantity) VALUES
+  (1, 1, 10, 'SH-1', 'Shirt', 10, 10, 2), (2, 1, 11, 'HT-1', 'Hat', 5, 5, 1), (3, 2, 10, 'SH-1', 'Shirt', 10, 10, 1);
+INSERT INTO orders_products_attributes (orders_products_id, products_options, products_options_values) VALUES (1, 'Size', 'L');
 INSERT INTO orders_status_history (orders_id, orders_status_id, comments) VALUES (1, 1, ''), (2, 1, '');
