@@ -1042,7 +1042,8 @@ ato:
 
                 sqlCmd.Parameters.Clear()
                 sqlCmd.Parameters.AddWithValue("@oid", ListView3.Items(i).SubItems(3).Text)
-                sqlCmd.CommandText = "select * from orders where orders_id=@oid"
+                sqlCmd.Parameters.AddWithValue("@domain", ListView3.Items(i).SubItems(2).Text)
+                sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
                 rs = sqlCmd.ExecuteReader
                 rs.Read()
                 appWord.Selection.TypeText("订单号：" & rs("orders_id"))
@@ -1060,7 +1061,7 @@ ato:
                 appWord.Selection.TypeText("【送货产品】")
                 appWord.Selection.TypeParagraph()
                 rs.Close()
-                sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid group by products_name"
+                sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid and domain=@domain group by products_name"
                 rss = sqlCmd.ExecuteReader
                 ii = 0
                 Do While rss.Read
@@ -1103,7 +1104,8 @@ ato:
             If ListView3.Items(i).Checked = True Then
                 sqlCmd.Parameters.Clear()
                 sqlCmd.Parameters.AddWithValue("@oid", ListView3.Items(i).SubItems(3).Text)
-                sqlCmd.CommandText = "select * from orders where orders_id=@oid"
+                sqlCmd.Parameters.AddWithValue("@domain", ListView3.Items(i).SubItems(2).Text)
+                sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
                 rs = sqlCmd.ExecuteReader
                 Dim ggd As Boolean = rs.Read()
                 dd = rs("orders_id")
@@ -1116,7 +1118,7 @@ ato:
                 guojia = rs("delivery_country")
                 vbmm = rs("delivery_postcode")
                 rs.Close()
-                sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid group by products_name"
+                sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid and domain=@domain group by products_name"
                 rss = sqlCmd.ExecuteReader
                 cc = 0
                 Do While rss.Read

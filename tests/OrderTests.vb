@@ -55,6 +55,7 @@ Public Class OrderTests
     Public Sub ExportsTheCheckedOrdersToCsv()
         UI.Run(Sub()
                    UI.Clean()
+                   UI.AddOrder("http://b.example", "1001", "Zed", "2026-11-15", "Boot")
                    UI.AddOrder("http://a.example", "1001", "Ann", "2026-11-15", "Shirt", "Hat")
                    UI.AddOrder("http://a.example", "1002", "Bob", "2026-11-15", "Cap")
                    UI.AddOrder("http://a.example", "1003", "Cid", "2026-11-15", "Sock")
@@ -72,6 +73,7 @@ Public Class OrderTests
     Public Sub ExportsTheCheckedOrdersToWord()
         UI.Run(Sub()
                    UI.Clean()
+                   UI.AddOrder("http://b.example", "1001", "Zed", "2026-11-15", "Boot")
                    UI.AddOrder("http://a.example", "1001", "Ann", "2026-11-15", "Shirt", "Hat")
                    UI.AddOrder("http://a.example", "1002", "Bob", "2026-11-15", "Cap")
                    UI.Main.ListView3.Items(1).Checked = True
@@ -83,6 +85,7 @@ Public Class OrderTests
                    Assert.Contains("产品名称：Hat", text)
                    Assert.Contains("http://a.example/images/Hat.jpg", text)
                    Assert.DoesNotContain("1002", text)
+                   Assert.DoesNotContain("Boot", text)
                End Sub)
     End Sub
 
