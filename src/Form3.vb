@@ -361,7 +361,7 @@ ato:
             sqlCmd.Parameters.AddWithValue("@domain", domain)
         End If
         If date1 <> "" And date2 <> "" Then
-            msg = msg & " and date_purchased>=@date1 and date_purchased<=@date2"
+            msg = msg & " and date_purchased>=@date1 and date_purchased<date(@date2,'+1 day')"
             sqlCmd.Parameters.AddWithValue("@date1", date1)
             sqlCmd.Parameters.AddWithValue("@date2", date2)
         End If
@@ -421,7 +421,7 @@ ato:
             sqlCmd.Parameters.AddWithValue("@domain", domain)
         End If
         If date1 <> "" And date2 <> "" Then
-            msg = msg & " and customers_info_date_account_created>=@date1 and customers_info_date_account_created<=@date2"
+            msg = msg & " and customers_info_date_account_created>=@date1 and customers_info_date_account_created<date(@date2,'+1 day')"
             sqlCmd.Parameters.AddWithValue("@date1", date1)
             sqlCmd.Parameters.AddWithValue("@date2", date2)
         End If

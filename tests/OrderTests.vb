@@ -12,22 +12,24 @@ Public Class OrderTests
                    UI.AddCustomer("http://a.example", "in@a.example", "2026-11-15 10:00:00")
                    UI.AddCustomer("http://a.example", "early@a.example", "2026-10-15 10:00:00")
                    UI.AddCustomer("http://b.example", "in@b.example", "2026-11-15 10:00:00")
+                   UI.AddCustomer("http://a.example", "last@a.example", "2026-11-30 09:00:00")
                    UI.AddOrder("http://a.example", "1", "In", "2026-11-15 10:00:00", "Shirt")
                    UI.AddOrder("http://a.example", "2", "Late", "2026-12-15 10:00:00", "Shirt")
                    UI.AddOrder("http://b.example", "3", "Other", "2026-11-15 10:00:00", "Shirt")
-                   Assert.Equal(3, UI.Main.ListView2.Items.Count)
+                   UI.AddOrder("http://a.example", "4", "Last", "2026-11-30 10:00:00", "Shirt")
+                   Assert.Equal(4, UI.Main.ListView2.Items.Count)
                    UI.Click(UI.Main, "PictureBox5_Click")
                    UI.Main.ComboBox2.SelectedIndex = 0
                    UI.Main.DateTimePicker1.Value = #11/1/2026#
                    UI.Main.DateTimePicker2.Value = #11/30/2026#
                    UI.Click(UI.Main, "Button6_Click")
-                   Assert.Equal({"in@a.example"}, UI.Main.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(7).Text))
+                   Assert.Equal({"last@a.example", "in@a.example"}, UI.Main.ListView2.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(7).Text))
                    UI.Click(UI.Main, "PictureBox6_Click")
                    UI.Main.ComboBox3.SelectedIndex = 0
                    UI.Main.DateTimePicker4.Value = #11/1/2026#
                    UI.Main.DateTimePicker3.Value = #11/30/2026#
                    UI.Click(UI.Main, "Button10_Click")
-                   Assert.Equal({"1"}, UI.Main.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
+                   Assert.Equal({"4", "1"}, UI.Main.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
                End Sub)
     End Sub
 
