@@ -65,6 +65,7 @@ Public Class Form3
         Return
 ato:
         If Err.Number <> 0 Then
+            If Not SqlConnection Is Nothing Then SqlConnection.Close()
             MsgBox("获取出错", 0, "提示")
         End If
     End Sub
@@ -133,6 +134,7 @@ ato:
         Return
 ato:
         If Err.Number <> 0 Then
+            If Not SqlConnection Is Nothing Then SqlConnection.Close()
             MsgBox("调用出错", MsgBoxStyle.Information, "提示")
         End If
     End Sub
@@ -321,6 +323,8 @@ ato:
         SqlConnection.Close()
         Return
 ato:
+        If Not SqlConnection Is Nothing Then SqlConnection.Close()
+        MsgBox("调用出错", 0, "提示")
     End Sub
     ''' <summary>
     ''' 订单列表
@@ -380,6 +384,8 @@ ato:
         SqlConnection.Close()
         Return
 ato:
+        If Not SqlConnection Is Nothing Then SqlConnection.Close()
+        MsgBox("调用出错", 0, "提示")
     End Sub
     ''' <summary>
     ''' 客户列表
@@ -440,6 +446,8 @@ ato:
         SqlConnection.Close()
         Return
 ato:
+        If Not SqlConnection Is Nothing Then SqlConnection.Close()
+        MsgBox("调用出错", 0, "提示")
     End Sub
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Me.WindowState = FormWindowState.Minimized
@@ -603,6 +611,7 @@ ato:
         Return
 ato:
         If Err.Number <> 0 Then
+            If Not SqlCon Is Nothing Then SqlCon.Close()
             MsgBox("删除出错", 0, "提示")
         End If
     End Sub
@@ -672,6 +681,7 @@ ato:
         Return
 ato:
         If Err.Number <> 0 Then
+            If Not SqlCon Is Nothing Then SqlCon.Close()
             MsgBox("删除出错", 0, "提示")
         End If
     End Sub
@@ -867,6 +877,7 @@ ato:
         Return
 ato:
         If Err.Number <> 0 Then
+            If Not SqlCon Is Nothing Then SqlCon.Close()
             MsgBox("删除出错", 0, "提示")
         End If
     End Sub

@@ -88,6 +88,7 @@ Public Class Form4
         Me.Close()
 100:
         If Err.Number <> 0 Then
+            If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
             MsgBox("保存出错", 64, "提示")
         End If
     End Sub

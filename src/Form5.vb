@@ -32,9 +32,10 @@ Public Class Form5
         ComboBox1.Items.Add("ShopEX")
         ComboBox1.SelectedIndex = 0
         ' When nid is empty, nothing is loaded and the fields stay blank.
+        Dim sqliteConnection As SQLiteConnection = Nothing
         If nid <> "" Then
 
-            Dim sqliteConnection As SQLiteConnection = New SQLiteConnection("Data Source=" + Application.StartupPath + "\task.db")
+            sqliteConnection = New SQLiteConnection("Data Source=" + Application.StartupPath + "\task.db")
             sqliteConnection.Open()
             Dim sqliteCmd As SQLiteCommand = New SQLiteCommand(sqliteConnection)
             sqliteCmd.CommandText = "select * from jiekou where id=@id"
@@ -42,7 +43,7 @@ Public Class Form5
             Dim reader As SQLiteDataReader = sqliteCmd.ExecuteReader()
             Dim temp As String
             ' The result of Read is not checked. If no row matches, the column reads below raise
-            ' an error and the handler reports it.
+            ' an error and the handler closes the connection and reports it.
             temp = reader.Read()
             urls.Text = reader("domain")
             pswd.Text = reader("pswd")
@@ -55,6 +56,7 @@ Public Class Form5
         End If
 100:
         If Err.Number <> 0 Then
+            If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
             MsgBox("调用出错", 64, "提示")
         End If
     End Sub
@@ -120,6 +122,7 @@ Public Class Form5
         Me.Close()
 100:
         If Err.Number <> 0 Then
+            If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
             MsgBox("保存出错", 64, "提示")
         End If
     End Sub

@@ -95,6 +95,7 @@ Public Class Form7
         End If
 100:
         If Err.Number <> 0 Then
+            If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
             MsgBox("更改出错", 64, "提示")
         End If
     End Sub
