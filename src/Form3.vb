@@ -46,7 +46,7 @@ Public Class Form3
                 For i = 0 To UBound(product) - 1
                     prod = Split(product(i), "|")
                     If prod(4) <> "" Then
-                        If checkuser(prod(4)) = False Then
+                        If checkuser(prod(4), SqlConnection) = False Then
                             sqlCmd.CommandText = "insert into customer(domain,customers_gender,customers_firstname,customers_lastname,customers_dob,customers_email_address,customers_nick,customers_telephone,customers_fax,customers_info_date_account_created,customers_info_date_of_last_logon,customers_info_number_of_logons)values(@domain,@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
                             sqlCmd.Parameters.Clear()
                             sqlCmd.Parameters.AddWithValue("@domain", domain)
@@ -90,7 +90,7 @@ ato:
                 product = Split(html, "{end}")
                 dbTrans = SqlConnection.BeginTransaction()
                 For i = 0 To UBound(product) - 1
-                    If product(i) <> "" AndAlso checkqq(Split(product(i), "|")(0), domain) = False Then
+                    If product(i) <> "" AndAlso checkqq(Split(product(i), "|")(0), domain, SqlConnection) = False Then
                         p = Split(product(i), "==")
                         x = Split(p(0), "|")
                         If x(18) = x(26) Then
@@ -138,11 +138,8 @@ ato:
             MsgBox("调用出错", MsgBoxStyle.Information, "提示")
         End If
     End Sub
-    Function checkuser(ByVal str As Object) As Boolean '检查用户信息
-        Dim SqlConnection As SQLiteConnection
+    Function checkuser(ByVal str As Object, ByVal SqlConnection As SQLiteConnection) As Boolean '检查用户信息
         Dim sqlCmd As SQLiteCommand
-        SqlConnection = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db")
-        SqlConnection.Open()
         sqlCmd = New SQLiteCommand(SqlConnection)
         sqlCmd.CommandText = "select * from customer where customers_email_address=@email"
         sqlCmd.Parameters.AddWithValue("@email", str)
@@ -155,14 +152,9 @@ ato:
         End If
         rs.Close()
         rs = Nothing
-        SqlConnection.Close()
-        SqlConnection = Nothing
     End Function
-    Function checkqq(ByVal qqun As Object, ByVal domain As Object) As Boolean '检查用户信息
-        Dim SqlConnection As SQLiteConnection
+    Function checkqq(ByVal qqun As Object, ByVal domain As Object, ByVal SqlConnection As SQLiteConnection) As Boolean '检查用户信息
         Dim sqlCmd As SQLiteCommand
-        SqlConnection = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db")
-        SqlConnection.Open()
         sqlCmd = New SQLiteCommand(SqlConnection)
         sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
         sqlCmd.Parameters.AddWithValue("@oid", qqun)
@@ -176,8 +168,6 @@ ato:
         End If
         rs.Close()
         rs = Nothing
-        SqlConnection.Close()
-        SqlConnection = Nothing
     End Function
     ''' <summary>
     ''' 窗体载入事件

@@ -39,6 +39,16 @@ Public Class ShopTests
                          End Sub)
     End Function
 
+    ''' <summary>Runs the body with task.db's page cache cut to two pages, so that a fetch writes more than the cache holds, as a big shop's fetch does.</summary>
+    Private Shared Sub WithSmallCache(ByVal body As Action)
+        UI.Sql("pragma default_cache_size=2")
+        Try
+            body()
+        Finally
+            UI.Sql("pragma default_cache_size=0")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub FetchesTheCustomersOfOneSiteThenOfAllOnce()
         UI.Run(Sub()
@@ -52,6 +62,9 @@ Public Class ShopTests
                    UI.Main.CheckBox2.Checked = True
                    Assert.Equal("", Fetch(UI.Main.Button5, "Button5_Click"))
                    Assert.Equal(2L, UI.Sql("select count(*) from customer"))
+                   Shop("insert into customers (customers_email_address) select concat(seq, \""@shop.example\"") from seq_1_to_1000")
+                   WithSmallCache(Sub() Assert.Equal("", Fetch(UI.Main.Button5, "Button5_Click")))
+                   Assert.Equal(1002L, UI.Sql("select count(*) from customer"))
                End Sub)
     End Sub
 
@@ -60,7 +73,7 @@ Public Class ShopTests
         UI.Run(Sub()
                    Ready("secret")
                    UI.Main.CheckBox4.Checked = True
-                   Assert.Equal("", Fetch(UI.Main.Button9, "Button9_Click"))
+                   WithSmallCache(Sub() Assert.Equal("", Fetch(UI.Main.Button9, "Button9_Click")))
                    Assert.Equal({"2|不一致|Ann Wu", "1|一致|Tom Lee"}, UI.Rows(UI.Main.ListView3).Select(Function(r) String.Join("|", r.Split("|"c).Skip(3).Take(3))))
                    Assert.Equal("1|Shirt|2|Size:L|shirt.jpg,1|Hat|1|:|hat.jpg,2|Shirt|1|:|shirt.jpg",
                                 UI.Sql("select group_concat(orders_id||'|'||products_name||'|'||products_quantity||'|'||attributes||'|'||products_image) from order_pro where domain=@p0", Site))
