@@ -16,7 +16,7 @@ Public Class Form5
         Me.Close()
     End Sub
 
-    Private Sub Form4_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form5_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Any failure jumps to label 100 and shows one message. A normal run also reaches the
         ' label, but with Err.Number at 0, so no message appears.
         On Error GoTo 100
@@ -39,12 +39,11 @@ Public Class Form5
             sqliteConnection.Open()
             Dim sqliteCmd As SQLiteCommand = New SQLiteCommand(sqliteConnection)
             sqliteCmd.CommandText = "select * from jiekou where id=@id"
-            sqliteCmd.Parameters.AddWithValue("@id", CStr(nid))
+            sqliteCmd.Parameters.AddWithValue("@id", nid)
             Dim reader As SQLiteDataReader = sqliteCmd.ExecuteReader()
-            Dim temp As String
             ' The result of Read is not checked. If no row matches, the column reads below raise
             ' an error and the handler closes the connection and reports it.
-            temp = reader.Read()
+            reader.Read()
             urls.Text = reader("domain")
             pswd.Text = reader("pswd")
             jk.Text = reader("jkurl")
@@ -114,7 +113,7 @@ Public Class Form5
         ' Field values are spliced into the SQL text after passing through checkstr. Only id is
         ' bound as a parameter.
         sqliteCmd.CommandText = "update jiekou set ca='" & checkstr(ComboBox1.Text) & "',domain='" & checkstr(urls.Text) & "',jkurl='" & checkstr(jk.Text) & "',pswd='" & checkstr(pswd.Text) & "' where id=@id"
-        sqliteCmd.Parameters.AddWithValue("@id", CStr(nid))
+        sqliteCmd.Parameters.AddWithValue("@id", nid)
         sqliteCmd.ExecuteNonQuery()
         sqliteConnection.Close()
         ' The main list is reloaded before closing so that it shows the saved values.

@@ -39,8 +39,8 @@ Public Class Form6
         sqliteConnection.Open()
         Dim sqliteCmd As SQLiteCommand = New SQLiteCommand(sqliteConnection)
         sqliteCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
-        sqliteCmd.Parameters.AddWithValue("@oid", CStr(kkid))
-        sqliteCmd.Parameters.AddWithValue("@domain", CStr(dqdomain))
+        sqliteCmd.Parameters.AddWithValue("@oid", kkid)
+        sqliteCmd.Parameters.AddWithValue("@domain", dqdomain)
         Dim reader As SQLiteDataReader = sqliteCmd.ExecuteReader()
         If reader.Read() Then
             ListView1.Items.Add("客户姓名").SubItems.Add(reader("customers_name"))

@@ -72,8 +72,8 @@ Public Class Form7
         sqliteConnection.Open()
         Dim sqliteCmd As SQLiteCommand = New SQLiteCommand(sqliteConnection)
         sqliteCmd.CommandText = "select jkurl,pswd from orders where orders_id=@oid and domain=@domain"
-        sqliteCmd.Parameters.AddWithValue("@oid", CStr(kkid))
-        sqliteCmd.Parameters.AddWithValue("@domain", CStr(dqdomain))
+        sqliteCmd.Parameters.AddWithValue("@oid", kkid)
+        sqliteCmd.Parameters.AddWithValue("@domain", dqdomain)
         Dim reader As SQLiteDataReader = sqliteCmd.ExecuteReader()
         reader.Read()
         Dim jkurl As String = reader("jkurl")
