@@ -19,14 +19,14 @@ Public Class Form3
     Private Const CS_DROPSHADOW = &H20000
     Public Declare Function SetClassLong Lib "user32" Alias "SetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer, ByVal dwNewLong As Integer) As Integer
     Public Declare Function GetClassLong Lib "user32" Alias "GetClassLongA" (ByVal hwnd As Integer, ByVal nIndex As Integer) As Integer
-    Public Delegate Sub SetListBoxCallBack(ByVal html As String, ByVal domain As String, ByVal YesOrNo As Boolean) '单一类别
-    Public zencart As SetListBoxCallBack
+    Public Delegate Sub savecustomersCallBack(ByVal html As String, ByVal domain As String, ByVal YesOrNo As Boolean) '获取客户信息
+    Public zencart As savecustomersCallBack
 
-    Public Delegate Sub SetListBoxl(ByVal html As String, ByVal domain As String, ByVal jkurl As String, ByVal pswd As String, ByVal YesOrNo As Boolean) '获取订单信息
-    Public zencart2 As SetListBoxl
+    Public Delegate Sub saveordersCallBack(ByVal html As String, ByVal domain As String, ByVal jkurl As String, ByVal pswd As String, ByVal YesOrNo As Boolean) '获取订单信息
+    Public zencart2 As saveordersCallBack
     Public Delegate Sub jieshule(ByVal YesOrNo As Boolean)
     Public jieshu As jieshule
-    Sub SetListBox(ByVal html As String, ByVal domain As String, ByVal YesOrNo As Boolean) '获取客户
+    Sub savecustomers(ByVal html As String, ByVal domain As String, ByVal YesOrNo As Boolean) '获取客户
         On Error GoTo ato
         Dim SqlConnection As SQLiteConnection
         Dim sqlCmd As SQLiteCommand
@@ -37,21 +37,21 @@ Public Class Form3
         Else
             Dim dbTrans As System.Data.Common.DbTransaction
             If InStr(html, "<br>") Then
-                Dim product() As String
-                Dim prod() As String
+                Dim customers() As String
+                Dim customer() As String
                 Dim i As Integer
                 Dim ii As Integer
-                product = Split(html, "<br>")
+                customers = Split(html, "<br>")
                 dbTrans = SqlConnection.BeginTransaction()
-                For i = 0 To UBound(product) - 1
-                    prod = Split(product(i), "|")
-                    If prod(4) <> "" Then
-                        If checkuser(prod(4), SqlConnection) = False Then
+                For i = 0 To UBound(customers) - 1
+                    customer = Split(customers(i), "|")
+                    If customer(4) <> "" Then
+                        If checkuser(customer(4), SqlConnection) = False Then
                             sqlCmd.CommandText = "insert into customer(domain,customers_gender,customers_firstname,customers_lastname,customers_dob,customers_email_address,customers_nick,customers_telephone,customers_fax,customers_info_date_account_created,customers_info_date_of_last_logon,customers_info_number_of_logons)values(@domain,@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10)"
                             sqlCmd.Parameters.Clear()
                             sqlCmd.Parameters.AddWithValue("@domain", domain)
                             For ii = 0 To 10
-                                sqlCmd.Parameters.AddWithValue("@p" & ii, prod(ii))
+                                sqlCmd.Parameters.AddWithValue("@p" & ii, customer(ii))
                             Next
                             sqlCmd.ExecuteNonQuery()
                         End If
@@ -69,7 +69,7 @@ ato:
             MsgBox("获取出错", 0, "提示")
         End If
     End Sub
-    Sub SetListBox2(ByVal html As String, ByVal domain As String, ByVal jkurl As String, ByVal pswd As String, ByVal YesOrNo As Boolean) '获取订单
+    Sub saveorders(ByVal html As String, ByVal domain As String, ByVal jkurl As String, ByVal pswd As String, ByVal YesOrNo As Boolean) '获取订单
         On Error GoTo ato
         Dim SqlConnection As SQLiteConnection
         Dim sqlCmd As SQLiteCommand
@@ -80,29 +80,29 @@ ato:
         Else
             Dim dbTrans As System.Data.Common.DbTransaction
             If InStr(html, "{end}") Then
-                Dim product() As String
+                Dim orders() As String
                 Dim p() As String
                 Dim i As Integer
                 Dim ii As Integer
                 Dim qq As Integer
                 Dim x() As String
-                Dim s
-                product = Split(html, "{end}")
+                Dim issame
+                orders = Split(html, "{end}")
                 dbTrans = SqlConnection.BeginTransaction()
-                For i = 0 To UBound(product) - 1
-                    If product(i) <> "" AndAlso checkqq(Split(product(i), "|")(0), domain, SqlConnection) = False Then
-                        p = Split(product(i), "==")
+                For i = 0 To UBound(orders) - 1
+                    If orders(i) <> "" AndAlso checkorder(Split(orders(i), "|")(0), domain, SqlConnection) = False Then
+                        p = Split(orders(i), "==")
                         x = Split(p(0), "|")
                         If x(18) = x(26) Then
-                            s = "一致"
+                            issame = "一致"
                         Else
-                            s = "不一致"
+                            issame = "不一致"
                         End If
 
                         sqlCmd.CommandText = "insert into orders(domain,orders_id,issame,customers_name,customers_company,customers_street_address,customers_suburb,customers_city,customers_postcode,customers_state,customers_country,customers_telephone,customers_email_address,delivery_name,delivery_company,delivery_street_address,delivery_suburb,delivery_city,delivery_postcode,delivery_state,delivery_country,billing_name,billing_company,billing_street_address,billing_suburb,billing_city,billing_postcode,billing_state,billing_country,date_purchased,orders_status_name,orders_date_finished,currency,order_total,jkurl,pswd)values(@domain,@x0,@issame,@x1,@x2,@x3,@x4,@x5,@x6,@x7,@x8,@x9,@x10,@x11,@x12,@x13,@x14,@x15,@x16,@x17,@x18,@x19,@x20,@x21,@x22,@x23,@x24,@x25,@x26,@x27,@x28,@x29,@x30,@x31,@jkurl,@pswd)"
                         sqlCmd.Parameters.Clear()
                         sqlCmd.Parameters.AddWithValue("@domain", domain)
-                        sqlCmd.Parameters.AddWithValue("@issame", s)
+                        sqlCmd.Parameters.AddWithValue("@issame", issame)
                         For ii = 0 To 31
                             sqlCmd.Parameters.AddWithValue("@x" & ii, x(ii))
                         Next
@@ -153,18 +153,18 @@ ato:
         rs.Close()
         rs = Nothing
     End Function
-    Function checkqq(ByVal qqun As Object, ByVal domain As Object, ByVal SqlConnection As SQLiteConnection) As Boolean '检查用户信息
+    Function checkorder(ByVal oid As Object, ByVal domain As Object, ByVal SqlConnection As SQLiteConnection) As Boolean '检查订单信息
         Dim sqlCmd As SQLiteCommand
         sqlCmd = New SQLiteCommand(SqlConnection)
         sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
-        sqlCmd.Parameters.AddWithValue("@oid", qqun)
+        sqlCmd.Parameters.AddWithValue("@oid", oid)
         sqlCmd.Parameters.AddWithValue("@domain", domain)
         Dim rs As SQLiteDataReader
         rs = sqlCmd.ExecuteReader
         If rs.HasRows Then
-            checkqq = True
+            checkorder = True
         Else
-            checkqq = False
+            checkorder = False
         End If
         rs.Close()
         rs = Nothing
@@ -177,8 +177,8 @@ ato:
     ''' <remarks></remarks>
     Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         dingwei = "1"
-        zencart = AddressOf SetListBox
-        zencart2 = AddressOf SetListBox2
+        zencart = AddressOf savecustomers
+        zencart2 = AddressOf saveorders
         jieshu = AddressOf jieshulebox
         urlTaskMux = New Mutex()
         SetClassLong(Me.Handle, GCL_STYLE, GetClassLong(Me.Handle, GCL_STYLE) Or CS_DROPSHADOW)
@@ -348,19 +348,19 @@ ato:
         SqlConnection = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db")
         SqlConnection.Open()
         sqlCmd = New SQLiteCommand(SqlConnection)
-        Dim msg As Object
-        msg = "select * from orders where 1=1"
+        Dim sql As Object
+        sql = "select * from orders where 1=1"
         If domain <> "" Then
-            msg = msg & " and domain=@domain"
+            sql = sql & " and domain=@domain"
             sqlCmd.Parameters.AddWithValue("@domain", domain)
         End If
         If date1 <> "" And date2 <> "" Then
-            msg = msg & " and date_purchased>=@date1 and date_purchased<date(@date2,'+1 day')"
+            sql = sql & " and date_purchased>=@date1 and date_purchased<date(@date2,'+1 day')"
             sqlCmd.Parameters.AddWithValue("@date1", date1)
             sqlCmd.Parameters.AddWithValue("@date2", date2)
         End If
-        msg = msg & " order by ID desc"
-        sqlCmd.CommandText = msg
+        sql = sql & " order by ID desc"
+        sqlCmd.CommandText = sql
         Dim rs As SQLiteDataReader
         rs = sqlCmd.ExecuteReader
         Dim i As Long
@@ -410,19 +410,19 @@ ato:
         SqlConnection = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db")
         SqlConnection.Open()
         sqlCmd = New SQLiteCommand(SqlConnection)
-        Dim msg As Object
-        msg = "select * from customer where 1=1"
+        Dim sql As Object
+        sql = "select * from customer where 1=1"
         If domain <> "" Then
-            msg = msg & " and domain=@domain"
+            sql = sql & " and domain=@domain"
             sqlCmd.Parameters.AddWithValue("@domain", domain)
         End If
         If date1 <> "" And date2 <> "" Then
-            msg = msg & " and customers_info_date_account_created>=@date1 and customers_info_date_account_created<date(@date2,'+1 day')"
+            sql = sql & " and customers_info_date_account_created>=@date1 and customers_info_date_account_created<date(@date2,'+1 day')"
             sqlCmd.Parameters.AddWithValue("@date1", date1)
             sqlCmd.Parameters.AddWithValue("@date2", date2)
         End If
-        msg = msg & " order by ID desc"
-        sqlCmd.CommandText = msg
+        sql = sql & " order by ID desc"
+        sqlCmd.CommandText = sql
         Dim rs As SQLiteDataReader
         rs = sqlCmd.ExecuteReader
         Dim i As Long
@@ -718,20 +718,20 @@ ato:
                 Exit Do
             Else
                 Dim z
-                z = getcloudapi()
+                z = geturl()
                 Dim p
                 p = Split(z, "|")
-                Dim hs
-                hs = p(1) & p(2) & "?action=customer"
-                Dim rss
-                rss = senddata("pswd=" & MD5(p(3), 16), hs, "")
+                Dim url
+                url = p(1) & p(2) & "?action=customer"
+                Dim html
+                html = senddata("pswd=" & MD5(p(3), 16), url, "")
                 If p(0) = "Zencart" Then
-                    Me.Invoke(zencart, rss, p(1), True)
+                    Me.Invoke(zencart, html, p(1), True)
                 End If
             End If
         Loop
     End Sub
-    Private Function getcloudapi() As String
+    Private Function geturl() As String
         Dim rt As String = ""
         urlTaskMux.WaitOne()
         If allurl.Count >= 1 Then
@@ -787,12 +787,12 @@ ato:
                 z = geturls()
                 Dim p
                 p = Split(z, "|")
-                Dim hs
-                hs = p(1) & p(2) & "?action=order"
-                Dim rss
-                rss = senddata("pswd=" & MD5(p(3), 16), hs, "")
+                Dim url
+                url = p(1) & p(2) & "?action=order"
+                Dim html
+                html = senddata("pswd=" & MD5(p(3), 16), url, "")
                 If p(0) = "Zencart" Then
-                    Me.Invoke(zencart2, rss, p(1), p(1) & p(2), p(3), True)
+                    Me.Invoke(zencart2, html, p(1), p(1) & p(2), p(3), True)
                 End If
             End If
         Loop
@@ -871,7 +871,7 @@ ato:
             MsgBox("删除出错", 0, "提示")
         End If
     End Sub
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles mailpsw.TextChanged
+    Private Sub mailpsw_TextChanged(sender As Object, e As EventArgs) Handles mailpsw.TextChanged
     End Sub
     Private Sub Label7_Click(sender As Object, e As EventArgs) Handles Label7.Click
     End Sub
@@ -899,8 +899,8 @@ ato:
     End Sub
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         If TextBox1.Text <> "" And TextBox2.Text <> "" Then
-            Dim mmmm
-            mmmm = "<?php" & vbCrLf &
+            Dim php
+            php = "<?php" & vbCrLf &
                 "header(""Content-type:text/html;charset=utf-8"");" & vbCrLf &
                 "error_reporting(0);" & vbCrLf &
                 "if($_POST[""pswd""]==""" & MD5(TextBox2.Text, 16) & """){" & vbCrLf &
@@ -1006,7 +1006,7 @@ ato:
                 "mysql_query($sqll,$conn);}" & vbCrLf &
                 "echo ""ok"";}}" & vbCrLf &
                 "?>"
-            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & "jiekou\" & TextBox1.Text & ".php", mmmm, False, New System.Text.UTF8Encoding(False))
+            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & "jiekou\" & TextBox1.Text & ".php", php, False, New System.Text.UTF8Encoding(False))
             MsgBox("成功生成", 0, "提示")
         Else
             MsgBox("请填写完整接口文件名和密码", 0, "提示")
@@ -1100,7 +1100,7 @@ ato:
         Dim i As Integer
         Dim rs As SQLiteDataReader
         Dim rss As SQLiteDataReader
-        Dim dd, gg, hh, mm, ll, rr As Object, cc As Integer, decz, vbmm, guojia As Object
+        Dim ordersid, city, deliveryname, suburb, street, state As Object, cc As Integer, telephone, postcode, guojia As Object
         For i = 0 To ListView3.Items.Count - 1
             If ListView3.Items(i).Checked = True Then
                 sqlCmd.Parameters.Clear()
@@ -1109,21 +1109,21 @@ ato:
                 sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
                 rs = sqlCmd.ExecuteReader
                 Dim ggd As Boolean = rs.Read()
-                dd = rs("orders_id")
-                decz = CStr(rs("customers_telephone"))
-                hh = rs("delivery_name")
-                ll = rs("delivery_street_address")
-                mm = rs("delivery_suburb")
-                gg = rs("delivery_city")
-                rr = rs("delivery_state")
+                ordersid = rs("orders_id")
+                telephone = CStr(rs("customers_telephone"))
+                deliveryname = rs("delivery_name")
+                street = rs("delivery_street_address")
+                suburb = rs("delivery_suburb")
+                city = rs("delivery_city")
+                state = rs("delivery_state")
                 guojia = rs("delivery_country")
-                vbmm = rs("delivery_postcode")
+                postcode = rs("delivery_postcode")
                 rs.Close()
                 sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid and domain=@domain group by products_name"
                 rss = sqlCmd.ExecuteReader
                 cc = 0
                 Do While rss.Read
-                    x += """" & dd & """" & "," & """" & "" & """" & "," & """" & rss("products_name") & """" & "," & """" & rss("zsl") & """" & "," & """" & hh & """" & "," & """" & ll & """" & "," & """" & mm & """" & "," & """" & gg & """" & "," & """" & rr & """" & "," & """" & vbmm & """" & "," & """" & guojia & """" & "," & """" & decz & """" & vbNewLine
+                    x += """" & ordersid & """" & "," & """" & "" & """" & "," & """" & rss("products_name") & """" & "," & """" & rss("zsl") & """" & "," & """" & deliveryname & """" & "," & """" & street & """" & "," & """" & suburb & """" & "," & """" & city & """" & "," & """" & state & """" & "," & """" & postcode & """" & "," & """" & guojia & """" & "," & """" & telephone & """" & vbNewLine
                 Loop
                 rss.Close()
             End If

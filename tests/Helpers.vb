@@ -118,12 +118,12 @@ Public Class UI
         Main.loadlist()
     End Sub
 
-    ''' <summary>A customer as a shop's interface answers it, stored through Form3.SetListBox.</summary>
+    ''' <summary>A customer as a shop's interface answers it, stored through Form3.savecustomers.</summary>
     Public Shared Sub AddCustomer(ByVal domain As String, ByVal email As String, ByVal created As String)
-        Main.SetListBox("m|Tom|Lee|1980-01-02|" & email & "|tom|555-0101||" & created & "|2026-12-01|3<br>", domain, True)
+        Main.savecustomers("m|Tom|Lee|1980-01-02|" & email & "|tom|555-0101||" & created & "|2026-12-01|3<br>", domain, True)
     End Sub
 
-    ''' <summary>An order with its products as a shop's interface answers it, stored through Form3.SetListBox2.</summary>
+    ''' <summary>An order with its products as a shop's interface answers it, stored through Form3.saveorders.</summary>
     Public Shared Sub AddOrder(ByVal domain As String, ByVal oid As String, ByVal name As String, ByVal purchased As String, ParamArray products() As String)
         Dim f(31) As String
         For i = 0 To 31
@@ -133,7 +133,7 @@ Public Class UI
         f(11) = name : f(13) = "1 Main St" : f(15) = "Springfield" : f(16) = "12345" : f(18) = "US"
         f(19) = name : f(26) = "US" : f(27) = purchased : f(28) = "Pending" : f(30) = "USD" : f(31) = "25.00"
         Dim lines As String = String.Join("", products.Select(Function(p) oid & "|M-" & p & "|" & p & "|10.0000|10.0000|2|Size:L|" & p & ".jpg<br>"))
-        Main.SetListBox2(Join(f, "|") & "==" & lines & "{end}", domain, domain & "/jk.php", "secret", True)
+        Main.saveorders(Join(f, "|") & "==" & lines & "{end}", domain, domain & "/jk.php", "secret", True)
     End Sub
 
     Public Shared Function Rows(ByVal list As ListView) As List(Of String)
