@@ -12,7 +12,6 @@ Public Class Form3
     Dim xcnum As Integer
     Dim allurls As Collection
     Dim xcnums As Integer
-    Dim errnum As Integer
     Dim dingwei
     Private m_ptDragStart As Point      '鼠标拖动开始位置
     Private Const GCL_STYLE = (-26)     '添加窗体阴影
@@ -188,27 +187,18 @@ ato:
             SQLiteConnection.CreateFile("task.db") '创建库
             newCon = New SQLiteConnection("Data Source=" & System.Windows.Forms.Application.StartupPath & "\" & "task.db") '连接库
             newCon.Open()
-            Dim sql As String
-            Dim sqll As String
-            Dim sqlll As String
-            Dim sqllll As String
-            Dim sqlCreateTable As String
             cmdCreate = newCon.CreateCommand
-            sqlCreateTable = "create table [jiekou] ([id] INTEGER PRIMARY KEY, [ca] TEXT,[domain] TEXT,[jkurl] TEXT,[pswd] TEXT)" '创建表
+            cmdCreate.CommandText = "create table [jiekou] ([id] INTEGER PRIMARY KEY, [ca] TEXT,[domain] TEXT,[jkurl] TEXT,[pswd] TEXT)" '创建表
             cmdCreate.Connection = newCon
-            cmdCreate.CommandText = sqlCreateTable
             cmdCreate.ExecuteNonQuery() '执行
-            sqllll = "create table [customer] ([id] INTEGER PRIMARY KEY, [domain] TEXT,[customers_gender] TEXT,[customers_firstname] TEXT,[customers_lastname] TEXT,[customers_dob] TEXT,[customers_email_address] TEXT,[customers_nick] TEXT,[customers_telephone] TEXT,[customers_fax] TEXT,[customers_info_date_account_created] TEXT,[customers_info_date_of_last_logon] TEXT,[customers_info_number_of_logons] TEXT)"
+            cmdCreate.CommandText = "create table [customer] ([id] INTEGER PRIMARY KEY, [domain] TEXT,[customers_gender] TEXT,[customers_firstname] TEXT,[customers_lastname] TEXT,[customers_dob] TEXT,[customers_email_address] TEXT,[customers_nick] TEXT,[customers_telephone] TEXT,[customers_fax] TEXT,[customers_info_date_account_created] TEXT,[customers_info_date_of_last_logon] TEXT,[customers_info_number_of_logons] TEXT)"
             cmdCreate.Connection = newCon
-            cmdCreate.CommandText = sqllll
             cmdCreate.ExecuteNonQuery()
-            sqll = "create table [orders] ([id] INTEGER PRIMARY KEY,[domain] TEXT,[orders_id] TEXT, [issame] TEXT,[customers_name] TEXT,[customers_company] TEXT,[customers_street_address] TEXT,[customers_suburb] TEXT,[customers_city] TEXT,[customers_postcode] TEXT,[customers_state] TEXT,[customers_country] TEXT,[customers_telephone] TEXT,[customers_email_address] TEXT,[delivery_name] TEXT,[delivery_company] TEXT,[delivery_street_address] TEXT,[delivery_suburb] TEXT,[delivery_city] TEXT,[delivery_postcode] TEXT,[delivery_state] TEXT,[delivery_country] TEXT,[billing_name] TEXT,[billing_company] TEXT,[billing_street_address] TEXT,[billing_suburb] TEXT,[billing_city] TEXT,[billing_postcode] TEXT,[billing_state] TEXT,[billing_country] TEXT,[date_purchased] TEXT,[orders_status_name] TEXT,[orders_date_finished] TEXT,[currency] TEXT,[order_total] TEXT,[jkurl] TEXT,[pswd] TEXT)"
+            cmdCreate.CommandText = "create table [orders] ([id] INTEGER PRIMARY KEY,[domain] TEXT,[orders_id] TEXT, [issame] TEXT,[customers_name] TEXT,[customers_company] TEXT,[customers_street_address] TEXT,[customers_suburb] TEXT,[customers_city] TEXT,[customers_postcode] TEXT,[customers_state] TEXT,[customers_country] TEXT,[customers_telephone] TEXT,[customers_email_address] TEXT,[delivery_name] TEXT,[delivery_company] TEXT,[delivery_street_address] TEXT,[delivery_suburb] TEXT,[delivery_city] TEXT,[delivery_postcode] TEXT,[delivery_state] TEXT,[delivery_country] TEXT,[billing_name] TEXT,[billing_company] TEXT,[billing_street_address] TEXT,[billing_suburb] TEXT,[billing_city] TEXT,[billing_postcode] TEXT,[billing_state] TEXT,[billing_country] TEXT,[date_purchased] TEXT,[orders_status_name] TEXT,[orders_date_finished] TEXT,[currency] TEXT,[order_total] TEXT,[jkurl] TEXT,[pswd] TEXT)"
             cmdCreate.Connection = newCon
-            cmdCreate.CommandText = sqll
             cmdCreate.ExecuteNonQuery()
-            sqlll = "create table [order_pro] ([id] INTEGER PRIMARY KEY, [domain] TEXT,[orders_id] TEXT,[products_model] TEXT,[products_name] TEXT,[products_price] TEXT,[final_price] TEXT,[products_quantity] TEXT,[attributes] TEXT,[products_image] TEXT)"
+            cmdCreate.CommandText = "create table [order_pro] ([id] INTEGER PRIMARY KEY, [domain] TEXT,[orders_id] TEXT,[products_model] TEXT,[products_name] TEXT,[products_price] TEXT,[final_price] TEXT,[products_quantity] TEXT,[attributes] TEXT,[products_image] TEXT)"
             cmdCreate.Connection = newCon
-            cmdCreate.CommandText = sqlll
             cmdCreate.ExecuteNonQuery()
             newCon.Close() '关闭
         End If
@@ -565,8 +555,8 @@ ato:
     Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
     End Sub
     Private Sub CheckBox1_Click(sender As Object, e As EventArgs) Handles CheckBox1.Click
-        Dim i As Integer, j As Integer, nn As Integer
-        Dim v As Integer, vv As Integer, vvv As Integer
+        Dim nn As Integer
+        Dim vv As Integer
         If CheckBox1.Checked = True Then
             For nn = 0 To ListView1.Items.Count - 1
                 ListView1.Items(nn).Checked = True
@@ -635,8 +625,8 @@ ato:
     Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
     End Sub
     Private Sub CheckBox3_Click(sender As Object, e As EventArgs) Handles CheckBox3.Click
-        Dim i As Integer, j As Integer, nn As Integer
-        Dim v As Integer, vv As Integer, vvv As Integer
+        Dim nn As Integer
+        Dim vv As Integer
         If CheckBox3.Checked = True Then
             For nn = 0 To ListView2.Items.Count - 1
                 ListView2.Items(nn).Checked = True
@@ -826,8 +816,8 @@ ato:
     Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
     End Sub
     Private Sub CheckBox5_Click(sender As Object, e As EventArgs) Handles CheckBox5.Click
-        Dim i As Integer, j As Integer, nn As Integer
-        Dim v As Integer, vv As Integer, vvv As Integer
+        Dim nn As Integer
+        Dim vv As Integer
         If CheckBox5.Checked = True Then
             For nn = 0 To ListView3.Items.Count - 1
                 ListView3.Items(nn).Checked = True
@@ -1037,7 +1027,6 @@ ato:
         Dim rs As SQLiteDataReader
         Dim rss As SQLiteDataReader
         Dim i As Integer
-        Dim ii As Integer
         For i = 0 To ListView3.Items.Count - 1
             If ListView3.Items(i).Checked = True Then
 
@@ -1064,7 +1053,6 @@ ato:
                 rs.Close()
                 sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid and domain=@domain group by products_name"
                 rss = sqlCmd.ExecuteReader
-                ii = 0
                 Do While rss.Read
                     appWord.Selection.TypeText("产品型号：" & rss("products_model"))
                     appWord.Selection.TypeParagraph()
@@ -1100,7 +1088,7 @@ ato:
         Dim i As Integer
         Dim rs As SQLiteDataReader
         Dim rss As SQLiteDataReader
-        Dim ordersid, city, deliveryname, suburb, street, state As Object, cc As Integer, telephone, postcode, guojia As Object
+        Dim ordersid, city, deliveryname, suburb, street, state As Object, telephone, postcode, guojia As Object
         For i = 0 To ListView3.Items.Count - 1
             If ListView3.Items(i).Checked = True Then
                 sqlCmd.Parameters.Clear()
@@ -1108,7 +1096,7 @@ ato:
                 sqlCmd.Parameters.AddWithValue("@domain", ListView3.Items(i).SubItems(2).Text)
                 sqlCmd.CommandText = "select * from orders where orders_id=@oid and domain=@domain"
                 rs = sqlCmd.ExecuteReader
-                Dim ggd As Boolean = rs.Read()
+                rs.Read()
                 ordersid = rs("orders_id")
                 telephone = CStr(rs("customers_telephone"))
                 deliveryname = rs("delivery_name")
@@ -1121,7 +1109,6 @@ ato:
                 rs.Close()
                 sqlCmd.CommandText = "select products_model,products_name,sum(products_quantity) as zsl,products_image from order_pro where orders_id=@oid and domain=@domain group by products_name"
                 rss = sqlCmd.ExecuteReader
-                cc = 0
                 Do While rss.Read
                     x += """" & ordersid & """" & "," & """" & "" & """" & "," & """" & rss("products_name") & """" & "," & """" & rss("zsl") & """" & "," & """" & deliveryname & """" & "," & """" & street & """" & "," & """" & suburb & """" & "," & """" & city & """" & "," & """" & state & """" & "," & """" & postcode & """" & "," & """" & guojia & """" & "," & """" & telephone & """" & vbNewLine
                 Loop
