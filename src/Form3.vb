@@ -65,7 +65,7 @@ Public Class Form3
 ato:
         If Err.Number <> 0 Then
             If Not SqlConnection Is Nothing Then SqlConnection.Close()
-            MsgBox("获取出错", 0, "提示")
+            MsgBox("获取出错", vbOKOnly, "提示")
         End If
     End Sub
     Sub saveorders(ByVal html As String, ByVal domain As String, ByVal jkurl As String, ByVal pswd As String, ByVal YesOrNo As Boolean) '获取订单
@@ -304,7 +304,7 @@ ato:
         Return
 ato:
         If Not SqlConnection Is Nothing Then SqlConnection.Close()
-        MsgBox("调用出错", 0, "提示")
+        MsgBox("调用出错", vbOKOnly, "提示")
     End Sub
     ''' <summary>
     ''' 订单列表
@@ -365,7 +365,7 @@ ato:
         Return
 ato:
         If Not SqlConnection Is Nothing Then SqlConnection.Close()
-        MsgBox("调用出错", 0, "提示")
+        MsgBox("调用出错", vbOKOnly, "提示")
     End Sub
     ''' <summary>
     ''' 客户列表
@@ -427,7 +427,7 @@ ato:
         Return
 ato:
         If Not SqlConnection Is Nothing Then SqlConnection.Close()
-        MsgBox("调用出错", 0, "提示")
+        MsgBox("调用出错", vbOKOnly, "提示")
     End Sub
     Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
         Me.WindowState = FormWindowState.Minimized
@@ -592,7 +592,7 @@ ato:
 ato:
         If Err.Number <> 0 Then
             If Not SqlCon Is Nothing Then SqlCon.Close()
-            MsgBox("删除出错", 0, "提示")
+            MsgBox("删除出错", vbOKOnly, "提示")
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -616,7 +616,7 @@ ato:
             Form5.Show()
             Form5.TopMost = True
         Else
-            MsgBox("请先选择一行编辑", 0, "提示")
+            MsgBox("请先选择一行编辑", vbOKOnly, "提示")
         End If
     End Sub
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
@@ -662,7 +662,7 @@ ato:
 ato:
         If Err.Number <> 0 Then
             If Not SqlCon Is Nothing Then SqlCon.Close()
-            MsgBox("删除出错", 0, "提示")
+            MsgBox("删除出错", vbOKOnly, "提示")
         End If
     End Sub
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -858,7 +858,7 @@ ato:
 ato:
         If Err.Number <> 0 Then
             If Not SqlCon Is Nothing Then SqlCon.Close()
-            MsgBox("删除出错", 0, "提示")
+            MsgBox("删除出错", vbOKOnly, "提示")
         End If
     End Sub
     Private Sub mailpsw_TextChanged(sender As Object, e As EventArgs) Handles mailpsw.TextChanged
@@ -885,7 +885,7 @@ ato:
         Dim strt
         strt = ComboBox1.Text & "|" & mailuser.Text & "|" & mailpsw.Text
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & "mailconfig.tmp", strt, False, Encoding.Default)
-        MsgBox("保存成功", 0, "提示")
+        MsgBox("保存成功", vbOKOnly, "提示")
     End Sub
     Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
         If TextBox1.Text <> "" And TextBox2.Text <> "" Then
@@ -997,9 +997,9 @@ ato:
                 "echo ""ok"";}}" & vbCrLf &
                 "?>"
             My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\" & "jiekou\" & TextBox1.Text & ".php", php, False, New System.Text.UTF8Encoding(False))
-            MsgBox("成功生成", 0, "提示")
+            MsgBox("成功生成", vbOKOnly, "提示")
         Else
-            MsgBox("请填写完整接口文件名和密码", 0, "提示")
+            MsgBox("请填写完整接口文件名和密码", vbOKOnly, "提示")
         End If
     End Sub
     Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged

@@ -28,7 +28,7 @@ Public Class Form4
         ComboBox1.SelectedIndex = 0
 100:
         If Err.Number <> 0 Then
-            MsgBox("调用出错", 64, "提示")
+            MsgBox("调用出错", vbInformation, "提示")
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class Form4
 100:
         If Err.Number <> 0 Then
             If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
-            MsgBox("保存出错", 64, "提示")
+            MsgBox("保存出错", vbInformation, "提示")
         End If
     End Sub
 End Class

@@ -56,7 +56,7 @@ Public Class Form5
 100:
         If Err.Number <> 0 Then
             If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
-            MsgBox("调用出错", 64, "提示")
+            MsgBox("调用出错", vbInformation, "提示")
         End If
     End Sub
 
@@ -122,7 +122,7 @@ Public Class Form5
 100:
         If Err.Number <> 0 Then
             If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
-            MsgBox("保存出错", 64, "提示")
+            MsgBox("保存出错", vbInformation, "提示")
         End If
     End Sub
 End Class

@@ -71,7 +71,7 @@ Public Class Form6
         sqliteConnection.Close()
 100:
         If Err.Number <> 0 Then
-            MsgBox("调用出错", 64, "提示")
+            MsgBox("调用出错", vbInformation, "提示")
         End If
     End Sub
 

@@ -26,7 +26,7 @@ Public Class Form7
         ComboBox1.SelectedIndex = 0
 100:
         If Err.Number <> 0 Then
-            MsgBox("调用出错", 64, "提示")
+            MsgBox("调用出错", vbInformation, "提示")
         End If
     End Sub
 
@@ -87,16 +87,16 @@ Public Class Form7
             sqliteCmd.ExecuteNonQuery()
             sqliteConnection.Close()
             Form3.loadlist3("", "", "")
-            MsgBox("更改成功", 0, "提示")
+            MsgBox("更改成功", vbOKOnly, "提示")
             Me.Close()
         Else
             sqliteConnection.Close()
-            MsgBox("更改失败，接口未确认", 0, "提示")
+            MsgBox("更改失败，接口未确认", vbOKOnly, "提示")
         End If
 100:
         If Err.Number <> 0 Then
             If Not sqliteConnection Is Nothing Then sqliteConnection.Close()
-            MsgBox("更改出错", 64, "提示")
+            MsgBox("更改出错", vbInformation, "提示")
         End If
     End Sub
 End Class
